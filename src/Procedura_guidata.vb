@@ -5,12 +5,7 @@ Partial Public Class Procedura_guidata
         ' When offline and no device is found, the send is skipped. The wizard moves to state 3
         ' and Timer2's action runs once at once instead of waiting for the first tick.
         If offline AndAlso (Not ricercaOffline()) Then
-            stato = 3
-            nuovaTab()
-            btnIndietro.Enabled = True
-            btnAvanti.Enabled = True
-            Call Timer2_action()
-            Timer2.Start()
+            avviaRicerca()
             Exit Sub
         End If
 
@@ -29,6 +24,15 @@ Partial Public Class Procedura_guidata
         pBar1.Visible = False
     End Sub
 
+    Private Sub avviaRicerca() Handles btnRicercaAut.Click
+        stato = 3
+        nuovaTab()
+        btnIndietro.Enabled = True
+        btnAvanti.Enabled = True
+        Call Timer2_action()
+        Timer2.Start()
+    End Sub
+
 
     Private Sub btnModCfg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnModCfg.Click
         stato = 8
@@ -41,7 +45,7 @@ Partial Public Class Procedura_guidata
         Me.Close()
     End Sub
 
-    Private Sub LinguaToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LinguaToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LinguaToolStripMenuItem1.Click
         cambiaLingua(True)
     End Sub
 
@@ -49,7 +53,7 @@ Partial Public Class Procedura_guidata
         showHelp()
     End Sub
 
-    Private Sub ControllaAggiornamentoToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ControllaAggiornamentoToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ControllaAggiornamentoToolStripMenuItem1.Click
         checkVersione()
     End Sub
 
@@ -225,7 +229,7 @@ Partial Public Class Procedura_guidata
     ''' type, thresholds, output modes, full-scale code, LED states and measured frequency, in that
     ''' order.
     ''' </summary>
-    Private Sub Timer4_Tick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Timer4_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer4.Tick
         Dim RegVal() As Integer
         Dim TipoFiltro As Integer
         Try
@@ -514,7 +518,7 @@ Partial Public Class Procedura_guidata
         End If
     End Sub
 
-    Private Sub Button21_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Button21_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnTestCfg.Click
         stato = 7
         btnAvanti.Enabled = False
         btnIndietro.Enabled = True
@@ -529,7 +533,7 @@ Partial Public Class Procedura_guidata
     ''' The item order here fixes the SelectedIndex-to-type mapping in the Cmb_Divfreq handlers.
     ''' Reordering or inserting items changes the codes produced.
     ''' </summary>
-    Private Sub ComboBoxModello_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ComboBoxModello_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ComboBoxModello.SelectedIndexChanged
 
         Cmb_Divfreq_out1.Items.Clear()
         Cmb_Divfreq_out2.Items.Clear()
@@ -584,6 +588,277 @@ Partial Public Class Procedura_guidata
 
     Private Sub TextBoxTipouscita1_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TextBoxTipouscita1.TextChanged
 
+    End Sub
+
+    Private indiceRicerca As Integer = -1
+    Private ReadOnly codiciUscita() As Integer = {&HA0, &H20, &H30, &H60, &H80, 0}
+    Private ReadOnly codiciRange() As Integer = {&H304, &H2E4, &H26F, &H230, &H218, &H20F, &HFF, 0}
+
+    Private Sub Procedura_guidata_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        mCom = New Controlli.clsSeriale
+        mRtu = New Controlli.clsModbus
+        cmbModbusCom.Items.AddRange(IO.Ports.SerialPort.GetPortNames())
+        txtStato.Text = My.Resources.StNonConnesso
+        cambiaLingua(False)
+        ComboBoxModello.SelectedIndex = 0
+        Cmb_Tipo_Ingresso.SelectedIndex = 0
+        Cmb_RangeFreq.SelectedIndex = 0
+        CmbMaxFreq.SelectedIndex = 0
+        stato = 0
+        btnIndietro.Enabled = False
+        nuovaTab()
+    End Sub
+
+    Private Sub nuovaTab()
+        Dim pagine() As TabPage = {TabPage35, TabPage30, TabPage27, TabPage31, Nothing, Nothing, Nothing, TabPage33, TabPage28, TabPage29, TabPage2, TabPage1, TabPage3, TabPage5, TabPage26}
+        TabControl1.SelectedTab = pagine(stato)
+        Timer4.Enabled = stato = 7
+    End Sub
+
+    Private Sub btnAvanti_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnAvanti.Click
+        Select Case stato
+            Case 1
+                offline = False
+                stato = 2
+            Case 3
+                stato = 2
+            Case Else
+                stato = stato + 1
+        End Select
+        btnAvanti.Enabled = stato <> 2 And stato <> 14
+        btnIndietro.Enabled = True
+        nuovaTab()
+    End Sub
+
+    Private Sub btnIndietro_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnIndietro.Click, btnStopRicAut.Click
+        Select Case stato
+            Case 2, 3
+                stato = 1
+            Case 7, 8, 10
+                stato = 2
+            Case 9
+                stato = 8
+            Case Else
+                stato = stato - 1
+        End Select
+        btnAvanti.Enabled = stato <> 2 And stato <> 8
+        btnIndietro.Enabled = stato <> 0
+        nuovaTab()
+    End Sub
+
+    Private Sub btnOffline_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnOffline.Click
+        offline = True
+        stato = 2
+        btnAvanti.Enabled = False
+        btnIndietro.Enabled = True
+        nuovaTab()
+    End Sub
+
+    Private Sub btnNuovaCfg_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnNuovaCfg.Click, btnChangeCfg.Click
+        stato = 10
+        btnAvanti.Enabled = True
+        btnIndietro.Enabled = True
+        nuovaTab()
+    End Sub
+
+    Private Function checkConnected(ByVal porta As String) As Boolean
+        Try
+            If mCom.Serial_isOpen Then mCom.Serial_Close()
+            mCom.Serial_Open(porta, 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One, 300, IO.Ports.Handshake.None)
+            mRtu.Modbus_setSerial(mCom)
+            mRtu.nRetry = 3
+            mRtu.Address = 1
+            mRtu.Timeout = 300
+            Return mRtu.Read_Holding_Registers(0, 1).Length = 1
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
+    Private Function ricercaOffline() As Boolean
+        For indice As Integer = 0 To cmbModbusCom.Items.Count - 1
+            If checkConnected(cmbModbusCom.Items(indice)) Then
+                cmbModbusCom.SelectedIndex = indice
+                offline = False
+                Return True
+            End If
+        Next
+        Return False
+    End Function
+
+    Private Sub Timer2_action() Handles Timer2.Tick
+        If stato <> 3 Then
+            Timer2.Stop()
+        ElseIf cmbModbusCom.Items.Count > 0 Then
+            indiceRicerca = (indiceRicerca + 1) Mod cmbModbusCom.Items.Count
+            pBarRicercaAut.Value = 100 * (indiceRicerca + 1) \ cmbModbusCom.Items.Count
+            If checkConnected(cmbModbusCom.Items(indiceRicerca)) Then
+                cmbModbusCom.SelectedIndex = indiceRicerca
+                offline = False
+                txtStato.Text = My.Resources.StConnesso
+                stato = 2
+                btnAvanti.Enabled = False
+                btnIndietro.Enabled = True
+                nuovaTab()
+            End If
+        End If
+    End Sub
+
+    Protected Overridable Sub visualizzaMsg(ByVal testo As String)
+        MessageBox.Show(testo, Text)
+    End Sub
+
+    Private Sub sendModbus(ByVal pBar As ProgressBar, ByVal message As Boolean)
+        pBar.Value = 0
+        If checkConnected(cmbModbusCom.SelectedItem) AndAlso mRtu.Write_Multiple_Registers(3, codificaCfg().Skip(3).ToArray()) Then
+            pBar.Value = 100
+            If message Then visualizzaMsg(My.Resources.InvioOk)
+        Else
+            visualizzaMsg(My.Resources.ErrComm)
+        End If
+        mCom.Serial_Close()
+    End Sub
+
+    Private Sub btnSendStrum_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSendStrum.Click
+        sendModbus(pBar3, True)
+    End Sub
+
+    Private Sub btnLoadStrum_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnLoadStrum.Click
+        pBar2.Value = 0
+        Dim registri() As Integer = If(checkConnected(cmbModbusCom.SelectedItem), mRtu.Read_Holding_Registers(0, 15), New Integer() {})
+        mCom.Serial_Close()
+        If registri.Length = 15 Then
+            pBar2.Value = 100
+            caricaCfg(registri)
+        Else
+            visualizzaMsg(My.Resources.ErrComm)
+        End If
+    End Sub
+
+    Private Sub btnSaveCfgFile_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSaveCfgFile.Click
+        Dim dialogo As New SaveFileDialog
+        If dialogo.ShowDialog() = DialogResult.OK Then salvaFile(dialogo.FileName)
+    End Sub
+
+    Friend Sub salvaFile(ByVal nomeFile As String)
+        IO.File.WriteAllLines(nomeFile, Array.ConvertAll(codificaCfg(), Function(registro) registro.ToString()))
+    End Sub
+
+    Private Sub btnLoadFile_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnLoadFile.Click
+        Dim dialogo As New OpenFileDialog
+        If dialogo.ShowDialog() = DialogResult.OK Then caricaFile(dialogo.FileName)
+    End Sub
+
+    Friend Sub caricaFile(ByVal nomeFile As String)
+        Dim righe() As String = IO.File.ReadAllLines(nomeFile)
+        If righe.Length = 15 AndAlso Array.TrueForAll(righe, Function(riga) Integer.TryParse(riga, 0)) Then
+            caricaCfg(Array.ConvertAll(righe, Function(riga) CInt(riga)))
+        Else
+            visualizzaMsg(My.Resources.ErrFile)
+        End If
+    End Sub
+
+    Private Function controlliSoglia(ByVal uscita As Integer) As NumericUpDown()
+        If uscita = 0 Then Return {SogliaMax1, SogliaMaxHys1, SogliaMIN1, SogliaMINHys1, Soglialow1, Sogliahigh1}
+        Return {SogliaMax2, SogliaMaxHys2, SogliaMIN2, SogliaMINHys2, Soglialow2, Sogliahigh2}
+    End Function
+
+    ''' <summary>
+    ''' Registers 0 to 14 as sent to the instrument and saved to a file. The thresholds of each
+    ''' output follow its type: 1 maximum, 2 minimum, 3 window; the other types send 0 and 0.
+    ''' </summary>
+    Private Function codificaCfg() As Integer()
+        Dim registri(14) As Integer
+        Dim tipi() As Integer = {Out1Type, Out2Type}
+        registri(0) = If(ComboBoxModello.SelectedIndex = 1, 117, 57) * 256
+        registri(3) = Cmb_Tipo_Ingresso.SelectedIndex
+        registri(4) = codiciUscita(Out1Type) + codiciUscita(Out2Type) \ 16
+        registri(5) = Divisore.Value
+        registri(6) = If(Cmb_RangeFreq.SelectedIndex = 0, &H8000, codiciRange(CmbMaxFreq.SelectedIndex))
+        For uscita As Integer = 0 To 1
+            Dim soglie() As NumericUpDown = controlliSoglia(uscita)
+            Dim su() As Decimal = {0, soglie(0).Value, soglie(2).Value + soglie(3).Value, soglie(5).Value, 0, 0}
+            Dim giu() As Decimal = {0, soglie(0).Value - soglie(1).Value, soglie(2).Value, soglie(4).Value, 0, 0}
+            setFloat(registri, 7 + 4 * uscita, su(tipi(uscita)))
+            setFloat(registri, 9 + 4 * uscita, giu(tipi(uscita)))
+        Next
+        Return registri
+    End Function
+
+    Private Sub caricaCfg(ByVal registri() As Integer)
+        Dim tipi() As Integer = {Array.IndexOf(codiciUscita, registri(4) And &HF0), Array.IndexOf(codiciUscita, (registri(4) And &HF) * 16)}
+        ComboBoxModello.SelectedIndex = If(registri(0) \ 256 = 117, 1, 0)
+        Cmb_Tipo_Ingresso.SelectedIndex = registri(3)
+        Cmb_Divfreq_out1.SelectedIndex = If(ComboBoxModello.SelectedIndex = 0, tipi(0) - 1, tipi(0) \ 5)
+        Cmb_Divfreq_out2.SelectedIndex = If(ComboBoxModello.SelectedIndex = 0, tipi(1) - 1, tipi(1) \ 5)
+        Divisore.Value = registri(5)
+        Cmb_RangeFreq.SelectedIndex = If((registri(6) And &H8000) <> 0, 0, 1)
+        CmbMaxFreq.SelectedIndex = Array.IndexOf(codiciRange, registri(6))
+        For uscita As Integer = 0 To 1
+            Dim soglie() As NumericUpDown = controlliSoglia(uscita)
+            Dim su As Decimal = getFloat(registri, 7 + 4 * uscita)
+            Dim giu As Decimal = getFloat(registri, 9 + 4 * uscita)
+            Select Case tipi(uscita)
+                Case 1
+                    soglie(0).Value = su
+                    soglie(1).Value = su - giu
+                Case 2
+                    soglie(2).Value = giu
+                    soglie(3).Value = su - giu
+                Case 3
+                    soglie(4).Value = giu
+                    soglie(5).Value = su
+            End Select
+        Next
+        stato = 9
+        btnAvanti.Enabled = False
+        btnIndietro.Enabled = True
+        nuovaTab()
+    End Sub
+
+    Private Sub cambiaLingua(ByVal cambia As Boolean)
+        If cambia Then
+            Threading.Thread.CurrentThread.CurrentUICulture = New Globalization.CultureInfo(If(Threading.Thread.CurrentThread.CurrentUICulture.TwoLetterISOLanguageName = "en", "it", "en"))
+        End If
+        Dim resources As New System.ComponentModel.ComponentResourceManager(GetType(Procedura_guidata))
+        resources.ApplyResources(Me, "$this")
+        applicaTesti(resources, Controls)
+        For Each voce As ToolStripItem In {ExitToolStripMenuItem, InformazioniToolStripMenuItem1, HelpToolStripMenuItem1, LinguaToolStripMenuItem1, ControllaAggiornamentoToolStripMenuItem1}
+            resources.ApplyResources(voce, voce.Name)
+        Next
+        Dim liste() As ComboBox = {ComboBoxModello, Cmb_Tipo_Ingresso, Cmb_RangeFreq, Cmb_Divfreq_out1, Cmb_Divfreq_out2}
+        Dim scelte() As Integer = Array.ConvertAll(liste, Function(lista) lista.SelectedIndex)
+        For indice As Integer = 0 To 2
+            liste(indice).Items.Clear()
+            liste(indice).Items.AddRange(My.Resources.ResourceManager.GetString(liste(indice).Name).Split("|"c))
+        Next
+        For indice As Integer = 0 To 4
+            liste(indice).SelectedIndex = scelte(indice)
+        Next
+    End Sub
+
+    Private Sub applicaTesti(ByVal resources As System.ComponentModel.ComponentResourceManager, ByVal controlli As Control.ControlCollection)
+        For Each controllo As Control In controlli
+            resources.ApplyResources(controllo, controllo.Name)
+            applicaTesti(resources, controllo.Controls)
+        Next
+    End Sub
+
+    Private Sub showHelp()
+        visualizzaMsg(My.Resources.Aiuto)
+    End Sub
+
+    Private Sub checkVersione()
+        Try
+            Dim versione As New Version(New Net.WebClient().DownloadString(Configuration.ConfigurationManager.AppSettings("UrlAggiornamento")).Trim())
+            If versione > My.Application.Info.Version Then
+                visualizzaMsg(My.Resources.NuovaVersione)
+            Else
+                visualizzaMsg(My.Resources.VersioneAggiornata)
+            End If
+        Catch ex As Exception
+            visualizzaMsg(My.Resources.ErrAggiornamento)
+        End Try
     End Sub
 
     'Form overrides dispose to clean up the component list.

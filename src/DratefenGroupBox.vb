@@ -1,0 +1,3 @@
+Public Class DratefenGroupBox
+    Inherits System.Windows.Forms.GroupBox
+End Class

@@ -1,0 +1,3 @@
+Public Class DratefenTabControl
+    Inherits System.Windows.Forms.TabControl
+End Class

@@ -1,0 +1,3 @@
+Public Class DratefenTabPage
+    Inherits System.Windows.Forms.TabPage
+End Class
