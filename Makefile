@@ -14,5 +14,5 @@ test: build
 	DISPLAY=:97 $(ESEGUI) $(HOME)/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe tests/bin/Debug/net48/EasyK111.Tests.dll -parallel none
 
 avvia: build
-	cd stubs/aggiornamento && python3 -m http.server 8000 --bind 127.0.0.1 & $(STRUMENTO) /dev/ttyUSB0 $(REGISTRI) & \
+	python3 -m http.server 8000 --bind 127.0.0.1 -d stubs/aggiornamento & $(STRUMENTO) /dev/ttyUSB0 $(REGISTRI) & \
 	trap 'kill $$(jobs -p)' EXIT; sleep 2; $(ESEGUI) src/bin/Debug/net48/EasyK111.exe
