@@ -250,6 +250,8 @@ Partial Public Class Procedura_guidata
                 btnAvanti.Enabled = False
                 btnIndietro.Enabled = True
                 nuovaTab()
+                mCom.Serial_Close()
+                Exit Sub
             End If
 
             'Reading of the status of the unit that indicates the range type
@@ -381,7 +383,6 @@ Partial Public Class Procedura_guidata
             End If
             'Reading the state of the leds
             pBarReading.Value = 0
-            If mCom.Serial_isOpen Then mCom.Serial_Close()
             pBarReading.Value = 20
             RegVal = mRtu.Read_Holding_Registers(2, 1)
             pBarReading.Value = 50

@@ -27,7 +27,6 @@ Namespace Controlli
         End Sub
 
         Public Sub Serial_Write(ByVal dati() As Byte)
-            If Not porta.IsOpen Then porta.Open()
             porta.DiscardInBuffer()
             porta.Write(dati, 0, dati.Length)
         End Sub
