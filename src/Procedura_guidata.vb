@@ -519,7 +519,7 @@ Partial Public Class Procedura_guidata
         End If
     End Sub
 
-    Private Sub Button21_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnTestCfg.Click
+    Private Sub btnTestCfg_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnTestCfg.Click
         stato = 7
         btnAvanti.Enabled = False
         btnIndietro.Enabled = True
