@@ -215,7 +215,7 @@ Partial Public Class Procedura_guidata
             SogliaMaxHys2.DecimalPlaces = 2
 
         Else
-            TextRangeMin.Text = String.Format("{0:0.0000}", 0.01 * Convert.ToDouble(Divisore.Value))
+            TextRangeMin.Text = String.Format("{0:0.0000}", 0.01 * Divisore.Value)
             TextRangeMax.Text = String.Format("{0:0}", 20000)
             CmbMaxFreq.Enabled = True
             SogliaMaxHys1.DecimalPlaces = 3
@@ -246,7 +246,6 @@ Partial Public Class Procedura_guidata
                 visualizzaMsg(My.Resources.ErrComm)
                 txtStato.Text = My.Resources.StNonConnesso
                 stato = 1
-                txtStato.Text = My.Resources.StNonConnesso
                 btnAvanti.Enabled = False
                 btnIndietro.Enabled = True
                 nuovaTab()
@@ -255,7 +254,6 @@ Partial Public Class Procedura_guidata
             End If
 
             'Reading of the status of the unit that indicates the range type
-            ReDim RegVal(1)
             ' If the reply is not two registers, or its high byte is neither 57 nor 117,
             ' TipoFiltro keeps its default of 0 and the alarm box is shown.
             RegVal = mRtu.Read_Holding_Registers(0, 2)
@@ -382,7 +380,6 @@ Partial Public Class Procedura_guidata
                 range = 20000
             End If
             'Reading the state of the leds
-            pBarReading.Value = 0
             pBarReading.Value = 20
             RegVal = mRtu.Read_Holding_Registers(2, 1)
             pBarReading.Value = 50
@@ -421,7 +418,6 @@ Partial Public Class Procedura_guidata
             End If
 
             'NOW READ THE HZ
-            ReDim RegVal(1)
             ' The measured frequency is the float in registers 99-100.
             RegVal = mRtu.Read_Holding_Registers(99, 2)
             pBarReading.Value = 70
